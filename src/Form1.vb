@@ -59,8 +59,20 @@ Public Class Form1
 
         ' The transfer form runs on its own thread with its own message loop, so it keeps painting
         ' while the upload blocks this thread.
+        Animate = Nothing
         Dim thr As New System.Threading.Thread(AddressOf ExecuteAnimateThread)
         thr.Start()
+
+    End Sub
+
+    Private Sub StopAnimate()
+
+        ' An upload that fails at once can get here before the transfer form exists, so wait for
+        ' its window, then close it through KillMe on the form's own thread.
+        Do While Animate Is Nothing OrElse Not Animate.IsHandleCreated
+            Thread.Sleep(10)
+        Loop
+        Animate.Invoke(New EventHandler(AddressOf Animate.KillMe), Me, EventArgs.Empty)
 
     End Sub
 
