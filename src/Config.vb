@@ -72,9 +72,17 @@ Public Class Config
         End Get
     End Property
 
+    ''' <summary>
+    ''' A WSEndpoint entry in dsConfig.xml points the program at another service address.
+    ''' </summary>
     Public ReadOnly Property WSEndpoint() As String
         Get
-            Return "https://www.transfer-service.example/FileTransferMgmtWS.asmx"
+            Dim row As DataRow = Find("WSEndpoint")
+            If Not row Is Nothing Then
+                Return row.Item("Value")
+            Else
+                Return "https://www.transfer-service.example/FileTransferMgmtWS.asmx"
+            End If
         End Get
     End Property
 
