@@ -71,7 +71,7 @@ Public Class TransferService
             context.Response.StatusCode = 200
         Catch ex As Exception
             reply = "<soap:Fault><faultcode>soap:Server</faultcode><faultstring>" & _
-                    System.Security.SecurityElement.Escape(ex.Message) & "</faultstring></soap:Fault>"
+                    System.Security.SecurityElement.Escape(ex.Message) & "</faultstring><detail /></soap:Fault>"
             context.Response.StatusCode = 500
         End Try
         Dim bytes() As Byte = Text.Encoding.UTF8.GetBytes("<?xml version=""1.0"" encoding=""utf-8""?>" & _
