@@ -107,22 +107,28 @@ Public Class TransferService
         Return Path.Combine(_store, request.SiteCode, dest.ToString())
     End Function
 
+    Private Function StoredFile(ByVal request As RequestBase, ByVal dest As DestFolderType, ByVal name As String) As String
+        Return Path.Combine(SiteFolder(request, dest), Path.GetFileName(name))
+    End Function
+
+    Private Shared Function FilesOf(ByVal folder As String) As String()
+        Return If(Directory.Exists(folder), Directory.GetFiles(folder), New String() {})
+    End Function
+
     Private Function UploadFile(ByVal request As UploadFileRequest) As UploadFileResponse
         Dim response As New UploadFileResponse
         If String.IsNullOrEmpty(request.Filename) OrElse String.IsNullOrEmpty(request.SiteCode) Then
             response.Message = "Filename and SiteCode are required"
             Return response
         End If
-        Dim folder As String = SiteFolder(request, request.DestFolder)
-        Directory.CreateDirectory(folder)
-        File.WriteAllBytes(Path.Combine(folder, Path.GetFileName(request.Filename)), If(request.Content, New Byte() {}))
+        Directory.CreateDirectory(SiteFolder(request, request.DestFolder))
+        File.WriteAllBytes(StoredFile(request, request.DestFolder, request.Filename), If(request.Content, New Byte() {}))
         response.Acknowledge = AcknowledgeType.Success
         Return response
     End Function
 
     Private Function ReceiveCustomerFileList(ByVal request As CustomerFileListRequest) As CustomerFileListResponse
-        Dim folder As String = SiteFolder(request, request.DestFolder)
-        Dim files() As String = If(Directory.Exists(folder), Directory.GetFiles(folder), New String() {})
+        Dim files() As String = FilesOf(SiteFolder(request, request.DestFolder))
         Dim response As New CustomerFileListResponse
         response.CustomerFileList = Array.ConvertAll(files, Function(f) New CustFileTransferObject With {.FileName = Path.GetFileName(f)})
         response.Acknowledge = AcknowledgeType.Success
@@ -130,13 +136,13 @@ Public Class TransferService
     End Function
 
     Private Function GetFile(ByVal request As DownLoadFilesRequest) As Byte()
-        Dim name As String = Path.Combine(SiteFolder(request, request.DestFolder), Path.GetFileName(request.FileName))
+        Dim name As String = StoredFile(request, request.DestFolder, request.FileName)
         If Not File.Exists(name) Then Throw New FileNotFoundException("File not found: " & request.FileName)
         Return File.ReadAllBytes(name)
     End Function
 
     Private Function DeleteCustomerFile(ByVal request As DeleteCustomerFileRequest) As DeleteCustomerFileResponse
-        Dim name As String = Path.Combine(SiteFolder(request, request.DestFolder), Path.GetFileName(request.Filename))
+        Dim name As String = StoredFile(request, request.DestFolder, request.Filename)
         Dim response As New DeleteCustomerFileResponse
         If File.Exists(name) Then
             File.Delete(name)
@@ -148,12 +154,10 @@ Public Class TransferService
     End Function
 
     Private Function GetLastUpgradeDate(ByVal request As LastUpgradeDateRequest) As LastUpgradeDateResponse
-        Dim folder As String = SiteFolder(request, DestFolderType.Upgrade)
+        Dim files() As String = FilesOf(SiteFolder(request, DestFolderType.Upgrade))
         Dim response As New LastUpgradeDateResponse
-        If Directory.Exists(folder) AndAlso Directory.GetFiles(folder).Length > 0 Then
-            For Each name As String In Directory.GetFiles(folder)
-                If File.GetLastWriteTime(name) > response.LastUpgradeDateTime Then response.LastUpgradeDateTime = File.GetLastWriteTime(name)
-            Next
+        If files.Length > 0 Then
+            response.LastUpgradeDateTime = files.Max(Function(name) File.GetLastWriteTime(name))
             response.Acknowledge = AcknowledgeType.Success
         Else
             response.Message = "No upgrade for site " & request.SiteCode
