@@ -29,7 +29,13 @@ Public Class Transfer
             ' Content spans the whole file: 1,024 bytes gives indexes 0 to 1023, and an empty file
             ' gives an empty array.
             ReDim Content(Length - 1)
-            fs.Read(Content, 0, Length)
+            ' A read may return fewer bytes than asked for, so read until the file is in or it ends.
+            Dim Offset As Integer = 0
+            Do While Offset < Length
+                Dim Count As Integer = fs.Read(Content, Offset, Length - Offset)
+                If Count = 0 Then Exit Do
+                Offset += Count
+            Loop
 
             Dim oFT As New FileTransferWSProxy.FileTransferMgmtWS
             Dim oRequest As New FileTransferWSProxy.UploadFileRequest
