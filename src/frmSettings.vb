@@ -22,23 +22,23 @@ Public Class frmSettings
     ''' Fields are saved unchecked, so empty values overwrite stored ones.
     ''' </summary>
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
-        Dim varD As New Config
-        varD.WarehousePassword = txtWarehousePassword.Text
-        varD.SiteCode = txtSiteCode.Text
-        varD.WarehouseCode = txtWarehouseCode.Text
+        Dim oConfig As New Config
+        oConfig.WarehousePassword = txtWarehousePassword.Text
+        oConfig.SiteCode = txtSiteCode.Text
+        oConfig.WarehouseCode = txtWarehouseCode.Text
         ' The chosen file path goes into ReadFolder, the same property the Load handler reads back
         ' into txtFile.
-        varD.ReadFolder = Me.txtFile.Text
-        varD.Save()
+        oConfig.ReadFolder = Me.txtFile.Text
+        oConfig.Save()
         Me.Close()
     End Sub
 
     Private Sub frmSettings_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim varD As New Config
-        Me.txtWarehousePassword.Text = varD.WarehousePassword
-        Me.txtWarehouseCode.Text = varD.WarehouseCode
-        Me.txtSiteCode.Text = varD.SiteCode
-        Me.txtFile.Text = varD.ReadFolder
+        Dim oConfig As New Config
+        Me.txtWarehousePassword.Text = oConfig.WarehousePassword
+        Me.txtWarehouseCode.Text = oConfig.WarehouseCode
+        Me.txtSiteCode.Text = oConfig.SiteCode
+        Me.txtFile.Text = oConfig.ReadFolder
     End Sub
 
     ''' <summary>
