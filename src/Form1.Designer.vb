@@ -87,7 +87,7 @@ Partial Class Form1
         Appearance6.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(233, Byte), Integer), CType(CType(216, Byte), Integer))
         Appearance6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Appearance6.ForegroundAlpha = Infragistics.Win.Alpha.UseAlphaLevel
-        Appearance6.Image = CType(resources.GetObject("Appearance2.Image"), Object)
+        Appearance6.Image = resources.GetObject("Appearance2.Image")
         Appearance6.ImageHAlign = Infragistics.Win.HAlign.Left
         Appearance6.ImageVAlign = Infragistics.Win.VAlign.Middle
         Me.cmdUpload.Appearance = Appearance6

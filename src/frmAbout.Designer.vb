@@ -29,9 +29,8 @@ Partial Class frmAbout
         Dim Appearance1 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim Appearance3 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim Appearance5 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
-        Dim Appearance6 As Infragistics.Win.Appearance
+        Dim Appearance6 As Infragistics.Win.Appearance = New Infragistics.Win.Appearance
         Dim resources As System.Resources.ResourceManager = New System.Resources.ResourceManager(GetType(frmAbout))
-        Appearance6 = New Infragistics.Win.Appearance
         Me.UltraLabel2 = New Infragistics.Win.Misc.UltraLabel
         Me.UltraLabel1 = New Infragistics.Win.Misc.UltraLabel
         Me.UltraLabel3 = New Infragistics.Win.Misc.UltraLabel
@@ -96,7 +95,7 @@ Partial Class frmAbout
         Appearance5.BackGradientStyle = Infragistics.Win.GradientStyle.HorizontalBump
         Me.picClient.Appearance = Appearance5
         Me.picClient.BorderShadowColor = System.Drawing.Color.Empty
-        Me.picClient.Image = CType(resources.GetObject("picClient.Image"), Object)
+        Me.picClient.Image = resources.GetObject("picClient.Image")
         Me.picClient.Location = New System.Drawing.Point(8, 8)
         Me.picClient.Name = "picClient"
         Me.picClient.Size = New System.Drawing.Size(48, 56)

@@ -63,7 +63,7 @@ Partial Public Class frmTransfer
         Appearance8.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
         Me.picWarehouse.Appearance = Appearance8
         Me.picWarehouse.BorderShadowColor = System.Drawing.Color.Empty
-        Me.picWarehouse.Image = CType(resources.GetObject("picWarehouse.Image"), Object)
+        Me.picWarehouse.Image = resources.GetObject("picWarehouse.Image")
         Me.picWarehouse.Location = New System.Drawing.Point(256, 40)
         Me.picWarehouse.Name = "picWarehouse"
         Me.picWarehouse.Size = New System.Drawing.Size(72, 56)
@@ -77,7 +77,7 @@ Partial Public Class frmTransfer
         Appearance9.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
         Me.picFile.Appearance = Appearance9
         Me.picFile.BorderShadowColor = System.Drawing.Color.Empty
-        Me.picFile.Image = CType(resources.GetObject("picFile.Image"), Object)
+        Me.picFile.Image = resources.GetObject("picFile.Image")
         Me.picFile.Location = New System.Drawing.Point(96, 56)
         Me.picFile.Name = "picFile"
         Me.picFile.Size = New System.Drawing.Size(32, 32)
@@ -91,7 +91,7 @@ Partial Public Class frmTransfer
         Appearance10.BackGradientStyle = Infragistics.Win.GradientStyle.Vertical
         Me.picClient.Appearance = Appearance10
         Me.picClient.BorderShadowColor = System.Drawing.Color.Empty
-        Me.picClient.Image = CType(resources.GetObject("picClient.Image"), Object)
+        Me.picClient.Image = resources.GetObject("picClient.Image")
         Me.picClient.Location = New System.Drawing.Point(40, 40)
         Me.picClient.Name = "picClient"
         Me.picClient.Size = New System.Drawing.Size(48, 56)
